@@ -1,0 +1,67 @@
+Option Explicit On 
+Option Strict On
+
+Imports System.Drawing
+Imports System.Data.OleDb
+
+Imports System.Threading
+Imports System.Net.Sockets
+Imports System.text
+Imports System.Security.Cryptography
+Imports MenuImageLib
+
+
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+#Region " Windows Form Designer generated code "
+
+    Public Sub New()
+        ' MyBase.New() must stay first. VB runs this class's field initializers right after it,
+        ' including creating SocketThread, so they run before InitializeComponent and before any
+        ' control exists.
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+    End Sub
+
+    'Form overrides dispose to clean up the component list.
+    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        ' Managed components are released only on an explicit Dispose. On the finalizer path
+        ' (disposing False) they may already be finalized and must not be touched.
+        If disposing Then
+            ' Guards against components being Nothing, which it stays if InitializeComponent never
+            ' assigns it.
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        ' Runs on both paths so the base form still releases its window handle and its own
+        ' resources.
+        MyBase.Dispose(disposing)
+    End Sub
+
+#End Region
+
+#Region " Variables and Constants and Objects"
+    Dim IsFirstTime As Boolean = False
+    Dim IsLoggedIn As Boolean = False
+    
+    ''' <summary>
+    ''' Only the Thread object is built here, as the form is constructed; it does not run until
+    ''' Start is called. A Thread can be started only once, and a second Start throws
+    ''' ThreadStateException, so restarting it needs a new Thread.
+    ''' </summary>
+    Dim SocketThread As New System.Threading.Thread(AddressOf GetMessages)
+    ''' <summary>
+    ''' Starts True, so a loop conditioned on it runs from the first pass.
+    ''' </summary>
+    Dim ContinueLoop As Boolean = True
+
+    Dim AddFormPreSetIndex As Integer = 0
+
+#End Region
+
+End Class
