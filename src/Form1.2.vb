@@ -46,8 +46,8 @@ Partial Public Class Form1
 #End Region
 
 #Region " Variables and Constants and Objects"
-    Dim IsFirstTime As Boolean = False
-    Dim IsLoggedIn As Boolean = False
+    Friend IsFirstTime As Boolean = False
+    Friend IsLoggedIn As Boolean = False
     
     ''' <summary>
     ''' Only the Thread object is built here, as the form is constructed; it does not run until
@@ -60,7 +60,7 @@ Partial Public Class Form1
     ''' </summary>
     Dim ContinueLoop As Boolean = True
 
-    Dim AddFormPreSetIndex As Integer = 0
+    Friend AddFormPreSetIndex As Integer = 0
 
 #End Region
 
