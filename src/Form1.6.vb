@@ -32,7 +32,10 @@ Partial Public Class Form1
         Dim EncryptedFile As String
         EncryptedFile = Application.StartupPath & "\Secure.enc"
 
-        If Not IO.File.Exists(EncryptedFile) Then StartUp.FirstTimeForm.ShowDialog()
+        If Not IO.File.Exists(EncryptedFile) Then
+            StartUp.MainForm.IsFirstTime = True
+            StartUp.FirstTimeForm.ShowDialog()
+        End If
 
         If StartUp.MainForm.IsFirstTime = True Then
             If Not IO.File.Exists(EncryptedFile) Then
