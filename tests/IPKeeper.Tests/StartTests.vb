@@ -14,6 +14,8 @@ Public Class StartTests
         StartUp.MainForm.LoadPasswordSettings()
         StartUp.MainForm.LoadTree()
         Assert.True(StartUp.OptionsForm.Show.Checked)
+        Assert.Equal(ChrW(0), StartUp.MainForm.server_password.PasswordChar)
+        Assert.Equal(ChrW(0), StartUp.AddItemForm.access_dbpassword.PasswordChar)
         Assert.Equal("8080", StartUp.OptionsForm.PortIn.Text)
         Dim Groups As TreeNodeCollection = StartUp.MainForm.ExplorerTree.Nodes(0).Nodes
         Assert.Equal({"Password Objects", "Hardware Objects", "Database Objects"}, {Groups(0).Text, Groups(1).Text, Groups(2).Text})

@@ -1,6 +1,6 @@
 ' Drives IPKeeper's forms in a test as a user would: a fresh set of forms in StartUp as Sub Main
-' makes them, clicks through each control's own Click handlers, and answers to the message boxes
-' that the code opens, which are closed here and their texts kept.
+' makes them, clicks and mouse presses through each control's own handlers, and answers to the
+' message boxes and dialogs that the code opens, which are closed here and their texts kept.
 Module Ui
 
     Public ReadOnly SecureFile As String = Path.Combine(Application.StartupPath, "Secure.enc")
@@ -23,15 +23,27 @@ Module Ui
         StartUp.MainForm.LoadPasswordSettings()
         StartUp.MainForm.LoadTree()
         Menus.BuildMenuButtons()
+        ' The main window counts as shown, as after Form1_Load, so that a panel's Visible is what
+        ' the code set; Mono keeps this in Control.is_visible. No window opens.
+        GetType(Control).GetField("is_visible", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(StartUp.MainForm, True)
     End Sub
 
     Public Sub Click(ByVal Target As Object)
         Target.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Target, New Object() {EventArgs.Empty})
     End Sub
 
-    ''' <summary>Runs Action, answering each message box that it opens; returns their texts.</summary>
-    Public Function Answering(ByVal Answer As DialogResult, ByVal Action As Action) As List(Of String)
+    Public Sub MouseDownOn(ByVal Node As TreeNode, ByVal Button As MouseButtons)
+        Dim Press As New MouseEventArgs(Button, 1, Node.Bounds.X + 2, Node.Bounds.Y + 2, 0)
+        GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Node.TreeView, New Object() {Press})
+    End Sub
+
+    ''' <summary>
+    ''' Runs Action, answering each message box that it opens; returns their texts. Each other
+    ''' dialog that it opens goes to OnDialog, which closes it.
+    ''' </summary>
+    Public Function Answering(ByVal Answer As DialogResult, ByVal Action As Action, Optional ByVal OnDialog As Action(Of Form) = Nothing) As List(Of String)
         Dim Texts As New List(Of String)
+        Dim Busy As Boolean = False
         Dim Watch As New Timer With {.Interval = 50}
         AddHandler Watch.Tick,
             Sub()
@@ -41,6 +53,10 @@ Module Ui
                     If Box.GetType().Name = "MessageBoxForm" AndAlso Box.Visible Then
                         Texts.Add(CStr(Box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Box)))
                         Box.DialogResult = Answer
+                    ElseIf Box.Modal AndAlso Box.Visible AndAlso OnDialog IsNot Nothing AndAlso Not Busy Then
+                        Busy = True
+                        OnDialog(Box)
+                        Busy = False
                     End If
                 Next
             End Sub
@@ -51,6 +67,37 @@ Module Ui
             Watch.Dispose()
         End Try
         Return Texts
+    End Function
+
+    ''' <summary>The control of that name on the form, whatever the case of its letters.</summary>
+    Public Function Field(ByVal Owner As Form, ByVal Name As String) As Control
+        Return CType(Owner.GetType().GetProperty(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase).GetValue(Owner), Control)
+    End Function
+
+    Public Function TextBoxesIn(ByVal Container As Control) As List(Of TextBox)
+        Dim Boxes As New List(Of TextBox)
+        For Each Child As Control In Container.Controls
+            If TypeOf Child Is TextBox Then Boxes.Add(CType(Child, TextBox))
+            Boxes.AddRange(TextBoxesIn(Child))
+        Next
+        Return Boxes
+    End Function
+
+    ''' <summary>
+    ''' Adds a record of the kind at that index of AddItem's list through "New Item...", each field
+    ''' holding its text box's name; returns the messages that Save gave.
+    ''' </summary>
+    Public Function AddRecord(ByVal Kind As Integer, ByVal Panel As String) As List(Of String)
+        Dim Saved As List(Of String) = Nothing
+        Answering(DialogResult.OK, Sub() Click(StartUp.MainForm.Button1),
+            Sub(Dialog)
+                StartUp.AddItemForm.SaveType.SelectedIndex = Kind
+                For Each Box As TextBox In TextBoxesIn(Field(StartUp.AddItemForm, Panel))
+                    Box.Text = Box.Name
+                Next
+                Saved = Answering(DialogResult.OK, Sub() Click(StartUp.AddItemForm.Save))
+            End Sub)
+        Return Saved
     End Function
 
     Public Function SecureXml() As XmlDocument
