@@ -13,12 +13,6 @@ Public Class RecordTests
         {8, "Panel_sql", "sql_update", "ssql_delete", "SQL Account", 2, 0},
         {9, "Panel_access", "access_update", "access_delete", "Access Account", 2, 1}}
 
-    Private Shared Function Category(ByVal Group As Integer, ByVal Index As Integer) As TreeNode
-        Dim Node As TreeNode = StartUp.MainForm.ExplorerTree.Nodes(0).Nodes(Group).Nodes(Index)
-        Node.Expand()
-        Return Node
-    End Function
-
     <Theory, MemberData(NameOf(Kinds))>
     Public Sub NewItemSavesEachKindAndTheTreeShowsItWithAllItsFields(ByVal Kind As Integer, ByVal Panel As String, ByVal Update As String, ByVal Delete As String, ByVal Header As String, ByVal Group As Integer, ByVal Index As Integer)
         NewProgram()

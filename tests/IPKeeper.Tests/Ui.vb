@@ -32,6 +32,13 @@ Module Ui
         Target.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Target, New Object() {EventArgs.Empty})
     End Sub
 
+    ''' <summary>A category of the tree, such as Servers, opened as a click on its "+" does.</summary>
+    Public Function Category(ByVal Group As Integer, ByVal Index As Integer) As TreeNode
+        Dim Node As TreeNode = StartUp.MainForm.ExplorerTree.Nodes(0).Nodes(Group).Nodes(Index)
+        Node.Expand()
+        Return Node
+    End Function
+
     Public Sub MouseDownOn(ByVal Node As TreeNode, ByVal Button As MouseButtons)
         Dim Press As New MouseEventArgs(Button, 1, Node.Bounds.X + 2, Node.Bounds.Y + 2, 0)
         GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Node.TreeView, New Object() {Press})
@@ -53,7 +60,7 @@ Module Ui
                     If Box.GetType().Name = "MessageBoxForm" AndAlso Box.Visible Then
                         Texts.Add(CStr(Box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Box)))
                         Box.DialogResult = Answer
-                    ElseIf Box.Modal AndAlso Box.Visible AndAlso OnDialog IsNot Nothing AndAlso Not Busy Then
+                    ElseIf Box.Modal AndAlso Loaded(Box) AndAlso OnDialog IsNot Nothing AndAlso Not Busy Then
                         Busy = True
                         OnDialog(Box)
                         Busy = False
@@ -67,6 +74,11 @@ Module Ui
             Watch.Dispose()
         End Try
         Return Texts
+    End Function
+
+    ''' <summary>A dialog is shown, with its Load handler run, once Mono sets Form.is_loaded.</summary>
+    Private Function Loaded(ByVal Dialog As Form) As Boolean
+        Return Dialog.Visible AndAlso CBool(GetType(Form).GetField("is_loaded", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Dialog))
     End Function
 
     ''' <summary>The control of that name on the form, whatever the case of its letters.</summary>
