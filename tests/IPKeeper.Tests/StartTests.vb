@@ -50,6 +50,19 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub AboutShowsTheNameAndVersionOfTheHeader()
+        NewProgram()
+        Dim Shown As String = Nothing
+        Answering(DialogResult.OK, Sub() Click(StartUp.MainForm.Button5),
+            Sub(Dialog)
+                Shown = StartUp.AboutForm.Label1.Text
+                Click(StartUp.AboutForm.Button1)
+            End Sub)
+        Assert.Equal("IP Keeper v1.0", Shown)
+        Assert.False(StartUp.AboutForm.Visible)
+    End Sub
+
+    <Fact>
     Public Sub DecryptReversesEncryptAndEachTextGetsItsOwnIV()
         Dim Text As String = "<Item Name=""Mail"">Pässwörd €</Item>"
         Assert.Equal(Text, Tools.Decrypt(Tools.Encrypt(Text, ""), ""))
