@@ -155,16 +155,16 @@ Partial Public Class AddItem
                     Exit Sub
                 End If
                 Dim EmailAccount As XmlNode = xmlDS.ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes(0)
-                li = li & "<Item Name=""" & emailaccount_objectname.Text & """>"
-                li = li & "<AccountName>" & emailaccount_accountname.Text & "</AccountName>"
-                li = li & "<EmailAddress>" & emailaccount_emailaddress.Text & "</EmailAddress>"
-                li = li & "<POP>" & emailaccount_pop.Text & "</POP>"
-                li = li & "<SMTP>" & emailaccount_smtp.Text & "</SMTP>"
-                li = li & "<POPPort>" & emailaccount_popport.Text & "</POPPort>"
-                li = li & "<SMTPPort>" & emailaccount_smtpport.Text & "</SMTPPort>"
-                li = li & "<Exchange>" & emailaccount_exchange.Text & "</Exchange>"
-                li = li & "<User>" & emailaccount_user.Text & "</User>"
-                li = li & "<Password>" & emailaccount_password.Text & "</Password>"
+                li = li & "<Item Name=""" & SecurityElement.Escape(emailaccount_objectname.Text) & """>"
+                li = li & "<AccountName>" & SecurityElement.Escape(emailaccount_accountname.Text) & "</AccountName>"
+                li = li & "<EmailAddress>" & SecurityElement.Escape(emailaccount_emailaddress.Text) & "</EmailAddress>"
+                li = li & "<POP>" & SecurityElement.Escape(emailaccount_pop.Text) & "</POP>"
+                li = li & "<SMTP>" & SecurityElement.Escape(emailaccount_smtp.Text) & "</SMTP>"
+                li = li & "<POPPort>" & SecurityElement.Escape(emailaccount_popport.Text) & "</POPPort>"
+                li = li & "<SMTPPort>" & SecurityElement.Escape(emailaccount_smtpport.Text) & "</SMTPPort>"
+                li = li & "<Exchange>" & SecurityElement.Escape(emailaccount_exchange.Text) & "</Exchange>"
+                li = li & "<User>" & SecurityElement.Escape(emailaccount_user.Text) & "</User>"
+                li = li & "<Password>" & SecurityElement.Escape(emailaccount_password.Text) & "</Password>"
                 li = li & "</Item>"
                 EmailAccount.InnerXml = EmailAccount.InnerXml & li
             Case "Password Objects - Network Account"
@@ -174,14 +174,14 @@ Partial Public Class AddItem
                     Exit Sub
                 End If
                 Dim NetworkAccount As XmlNode = xmlDS.ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes(1)
-                li = li & "<Item Name=""" & network_objectname.Text & """>"
-                li = li & "<AccountName>" & network_accountname.Text & "</AccountName>"
-                li = li & "<Company>" & network_company.Text & "</Company>"
-                li = li & "<Domain>" & network_domain.Text & "</Domain>"
-                li = li & "<ActiveDirectory>" & network_activedirectory.Text & "</ActiveDirectory>"
-                li = li & "<AccountType>" & network_accounttype.Text & "</AccountType>"
-                li = li & "<User>" & network_user.Text & "</User>"
-                li = li & "<Password>" & network_password.Text & "</Password>"
+                li = li & "<Item Name=""" & SecurityElement.Escape(network_objectname.Text) & """>"
+                li = li & "<AccountName>" & SecurityElement.Escape(network_accountname.Text) & "</AccountName>"
+                li = li & "<Company>" & SecurityElement.Escape(network_company.Text) & "</Company>"
+                li = li & "<Domain>" & SecurityElement.Escape(network_domain.Text) & "</Domain>"
+                li = li & "<ActiveDirectory>" & SecurityElement.Escape(network_activedirectory.Text) & "</ActiveDirectory>"
+                li = li & "<AccountType>" & SecurityElement.Escape(network_accounttype.Text) & "</AccountType>"
+                li = li & "<User>" & SecurityElement.Escape(network_user.Text) & "</User>"
+                li = li & "<Password>" & SecurityElement.Escape(network_password.Text) & "</Password>"
                 li = li & "</Item>"
                 NetworkAccount.InnerXml = NetworkAccount.InnerXml & li
             Case "Password Objects - Web Site Accounts"
@@ -191,13 +191,13 @@ Partial Public Class AddItem
                     Exit Sub
                 End If
                 Dim WebSiteAccount As XmlNode = xmlDS.ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes(2)
-                li = li & "<Item Name=""" & web_objectname.Text & """>"
-                li = li & "<AccountName>" & web_accountname.Text & "</AccountName>"
-                li = li & "<URL1>" & web_url1.Text & "</URL1>"
-                li = li & "<URL2>" & web_url2.Text & "</URL2>"
-                li = li & "<URL3>" & web_url3.Text & "</URL3>"
-                li = li & "<User>" & web_user.Text & "</User>"
-                li = li & "<Password>" & web_password.Text & "</Password>"
+                li = li & "<Item Name=""" & SecurityElement.Escape(web_objectname.Text) & """>"
+                li = li & "<AccountName>" & SecurityElement.Escape(web_accountname.Text) & "</AccountName>"
+                li = li & "<URL1>" & SecurityElement.Escape(web_url1.Text) & "</URL1>"
+                li = li & "<URL2>" & SecurityElement.Escape(web_url2.Text) & "</URL2>"
+                li = li & "<URL3>" & SecurityElement.Escape(web_url3.Text) & "</URL3>"
+                li = li & "<User>" & SecurityElement.Escape(web_user.Text) & "</User>"
+                li = li & "<Password>" & SecurityElement.Escape(web_password.Text) & "</Password>"
                 li = li & "</Item>"
                 WebSiteAccount.InnerXml = WebSiteAccount.InnerXml & li
             Case "Password Objects - Windows Accounts"
@@ -207,16 +207,16 @@ Partial Public Class AddItem
                     Exit Sub
                 End If
                 Dim WindowsAccount As XmlNode = xmlDS.ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes(3)
-                li = li & "<Item Name=""" & windows_objectname.Text & """>"
-                li = li & "<AccountName>" & windows_accountname.Text & "</AccountName>"
-                li = li & "<Company>" & windows_company.Text & "</Company>"
-                li = li & "<Domain>" & windows_domain.Text & "</Domain>"
-                li = li & "<ActiveDirectory>" & windows_activedirectory.Text & "</ActiveDirectory>"
-                li = li & "<AccountType>" & windows_accounttype.Text & "</AccountType>"
-                li = li & "<IPAddress1>" & windows_ipaddress1.Text & "</IPAddress1>"
-                li = li & "<IPAddress2>" & windows_ipaddress2.Text & "</IPAddress2>"
-                li = li & "<User>" & windows_user.Text & "</User>"
-                li = li & "<Password>" & windows_password.Text & "</Password>"
+                li = li & "<Item Name=""" & SecurityElement.Escape(windows_objectname.Text) & """>"
+                li = li & "<AccountName>" & SecurityElement.Escape(windows_accountname.Text) & "</AccountName>"
+                li = li & "<Company>" & SecurityElement.Escape(windows_company.Text) & "</Company>"
+                li = li & "<Domain>" & SecurityElement.Escape(windows_domain.Text) & "</Domain>"
+                li = li & "<ActiveDirectory>" & SecurityElement.Escape(windows_activedirectory.Text) & "</ActiveDirectory>"
+                li = li & "<AccountType>" & SecurityElement.Escape(windows_accounttype.Text) & "</AccountType>"
+                li = li & "<IPAddress1>" & SecurityElement.Escape(windows_ipaddress1.Text) & "</IPAddress1>"
+                li = li & "<IPAddress2>" & SecurityElement.Escape(windows_ipaddress2.Text) & "</IPAddress2>"
+                li = li & "<User>" & SecurityElement.Escape(windows_user.Text) & "</User>"
+                li = li & "<Password>" & SecurityElement.Escape(windows_password.Text) & "</Password>"
                 li = li & "</Item>"
                 WindowsAccount.InnerXml = WindowsAccount.InnerXml & li
             Case "Hardware Objects - Servers"
@@ -226,16 +226,16 @@ Partial Public Class AddItem
                     Exit Sub
                 End If
                 Dim ServersList As XmlNode = xmlDS.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(0)
-                li = li & "<Item Name=""" & server_objectname.Text & """>"
-                li = li & "<AccountName>" & server_accountname.Text & "</AccountName>"
-                li = li & "<Company>" & server_company.Text & "</Company>"
-                li = li & "<Domain>" & server_domain.Text & "</Domain>"
-                li = li & "<ActiveDirectory>" & server_activedirectory.Text & "</ActiveDirectory>"
-                li = li & "<AccountType>" & server_accounttype.Text & "</AccountType>"
-                li = li & "<IPAddress1>" & server_ipaddress1.Text & "</IPAddress1>"
-                li = li & "<IPAddress2>" & server_ipaddress2.Text & "</IPAddress2>"
-                li = li & "<User>" & server_user.Text & "</User>"
-                li = li & "<Password>" & server_password.Text & "</Password>"
+                li = li & "<Item Name=""" & SecurityElement.Escape(server_objectname.Text) & """>"
+                li = li & "<AccountName>" & SecurityElement.Escape(server_accountname.Text) & "</AccountName>"
+                li = li & "<Company>" & SecurityElement.Escape(server_company.Text) & "</Company>"
+                li = li & "<Domain>" & SecurityElement.Escape(server_domain.Text) & "</Domain>"
+                li = li & "<ActiveDirectory>" & SecurityElement.Escape(server_activedirectory.Text) & "</ActiveDirectory>"
+                li = li & "<AccountType>" & SecurityElement.Escape(server_accounttype.Text) & "</AccountType>"
+                li = li & "<IPAddress1>" & SecurityElement.Escape(server_ipaddress1.Text) & "</IPAddress1>"
+                li = li & "<IPAddress2>" & SecurityElement.Escape(server_ipaddress2.Text) & "</IPAddress2>"
+                li = li & "<User>" & SecurityElement.Escape(server_user.Text) & "</User>"
+                li = li & "<Password>" & SecurityElement.Escape(server_password.Text) & "</Password>"
                 li = li & "</Item>"
                 ServersList.InnerXml = ServersList.InnerXml & li
             Case "Hardware Objects - Workstations"
@@ -245,16 +245,16 @@ Partial Public Class AddItem
                     Exit Sub
                 End If
                 Dim WorkstationsList As XmlNode = xmlDS.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(1)
-                li = li & "<Item Name=""" & workstation_objectname.Text & """>"
-                li = li & "<AccountName>" & workstation_accountname.Text & "</AccountName>"
-                li = li & "<Company>" & workstation_company.Text & "</Company>"
-                li = li & "<Domain>" & workstation_domain.Text & "</Domain>"
-                li = li & "<ActiveDirectory>" & workstation_activedirectory.Text & "</ActiveDirectory>"
-                li = li & "<AccountType>" & workstation_accounttype.Text & "</AccountType>"
-                li = li & "<IPAddress1>" & workstation_ipaddress1.Text & "</IPAddress1>"
-                li = li & "<IPAddress2>" & workstation_ipaddress2.Text & "</IPAddress2>"
-                li = li & "<User>" & workstation_user.Text & "</User>"
-                li = li & "<Password>" & workstation_password.Text & "</Password>"
+                li = li & "<Item Name=""" & SecurityElement.Escape(workstation_objectname.Text) & """>"
+                li = li & "<AccountName>" & SecurityElement.Escape(workstation_accountname.Text) & "</AccountName>"
+                li = li & "<Company>" & SecurityElement.Escape(workstation_company.Text) & "</Company>"
+                li = li & "<Domain>" & SecurityElement.Escape(workstation_domain.Text) & "</Domain>"
+                li = li & "<ActiveDirectory>" & SecurityElement.Escape(workstation_activedirectory.Text) & "</ActiveDirectory>"
+                li = li & "<AccountType>" & SecurityElement.Escape(workstation_accounttype.Text) & "</AccountType>"
+                li = li & "<IPAddress1>" & SecurityElement.Escape(workstation_ipaddress1.Text) & "</IPAddress1>"
+                li = li & "<IPAddress2>" & SecurityElement.Escape(workstation_ipaddress2.Text) & "</IPAddress2>"
+                li = li & "<User>" & SecurityElement.Escape(workstation_user.Text) & "</User>"
+                li = li & "<Password>" & SecurityElement.Escape(workstation_password.Text) & "</Password>"
                 li = li & "</Item>"
                 WorkstationsList.InnerXml = WorkstationsList.InnerXml & li
             Case "Hardware Objects - Remote Systems"
@@ -264,16 +264,16 @@ Partial Public Class AddItem
                     Exit Sub
                 End If
                 Dim RemoteList As XmlNode = xmlDS.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(2)
-                li = li & "<Item Name=""" & remote_objectname.Text & """>"
-                li = li & "<AccountName>" & remote_accountname.Text & "</AccountName>"
-                li = li & "<Company>" & remote_company.Text & "</Company>"
-                li = li & "<ConnectionApp>" & remote_connectionapp.Text & "</ConnectionApp>"
-                li = li & "<IPAddress1>" & remote_ipaddress1.Text & "</IPAddress1>"
-                li = li & "<IPAddress2>" & remote_ipaddress2.Text & "</IPAddress2>"
-                li = li & "<TerminalUser>" & remote_terminaluser.Text & "</TerminalUser>"
-                li = li & "<TerminalPassword>" & remote_terminalpassword.Text & "</TerminalPassword>"
-                li = li & "<RemoteUser>" & remote_remoteuser.Text & "</RemoteUser>"
-                li = li & "<RemotePassword>" & remote_remotepassword.Text & "</RemotePassword>"
+                li = li & "<Item Name=""" & SecurityElement.Escape(remote_objectname.Text) & """>"
+                li = li & "<AccountName>" & SecurityElement.Escape(remote_accountname.Text) & "</AccountName>"
+                li = li & "<Company>" & SecurityElement.Escape(remote_company.Text) & "</Company>"
+                li = li & "<ConnectionApp>" & SecurityElement.Escape(remote_connectionapp.Text) & "</ConnectionApp>"
+                li = li & "<IPAddress1>" & SecurityElement.Escape(remote_ipaddress1.Text) & "</IPAddress1>"
+                li = li & "<IPAddress2>" & SecurityElement.Escape(remote_ipaddress2.Text) & "</IPAddress2>"
+                li = li & "<TerminalUser>" & SecurityElement.Escape(remote_terminaluser.Text) & "</TerminalUser>"
+                li = li & "<TerminalPassword>" & SecurityElement.Escape(remote_terminalpassword.Text) & "</TerminalPassword>"
+                li = li & "<RemoteUser>" & SecurityElement.Escape(remote_remoteuser.Text) & "</RemoteUser>"
+                li = li & "<RemotePassword>" & SecurityElement.Escape(remote_remotepassword.Text) & "</RemotePassword>"
                 li = li & "</Item>"
                 RemoteList.InnerXml = RemoteList.InnerXml & li
             Case "Database Objects - SQL Server Database"
@@ -283,16 +283,16 @@ Partial Public Class AddItem
                     Exit Sub
                 End If
                 Dim SQLServer As XmlNode = xmlDS.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(0)
-                li = li & "<Item Name=""" & sql_objectname.Text & """>"
-                li = li & "<AccountName>" & sql_accountname.Text & "</AccountName>"
-                li = li & "<Company>" & sql_company.Text & "</Company>"
-                li = li & "<ServerName>" & sql_servername.Text & "</ServerName>"
-                li = li & "<IPAddress>" & sql_ipaddress.Text & "</IPAddress>"
-                li = li & "<DatabaseName>" & sql_databasename.Text & "</DatabaseName>"
-                li = li & "<ServerUser>" & sql_serveruser.Text & "</ServerUser>"
-                li = li & "<ServerPassword>" & sql_serverpassword.Text & "</ServerPassword>"
-                li = li & "<SQLUser>" & sql_sqluser.Text & "</SQLUser>"
-                li = li & "<SQLPassword>" & sql_sqlpassword.Text & "</SQLPassword>"
+                li = li & "<Item Name=""" & SecurityElement.Escape(sql_objectname.Text) & """>"
+                li = li & "<AccountName>" & SecurityElement.Escape(sql_accountname.Text) & "</AccountName>"
+                li = li & "<Company>" & SecurityElement.Escape(sql_company.Text) & "</Company>"
+                li = li & "<ServerName>" & SecurityElement.Escape(sql_servername.Text) & "</ServerName>"
+                li = li & "<IPAddress>" & SecurityElement.Escape(sql_ipaddress.Text) & "</IPAddress>"
+                li = li & "<DatabaseName>" & SecurityElement.Escape(sql_databasename.Text) & "</DatabaseName>"
+                li = li & "<ServerUser>" & SecurityElement.Escape(sql_serveruser.Text) & "</ServerUser>"
+                li = li & "<ServerPassword>" & SecurityElement.Escape(sql_serverpassword.Text) & "</ServerPassword>"
+                li = li & "<SQLUser>" & SecurityElement.Escape(sql_sqluser.Text) & "</SQLUser>"
+                li = li & "<SQLPassword>" & SecurityElement.Escape(sql_sqlpassword.Text) & "</SQLPassword>"
                 li = li & "</Item>"
                 SQLServer.InnerXml = SQLServer.InnerXml & li
             Case "Database Objects - Access Database"
@@ -302,16 +302,16 @@ Partial Public Class AddItem
                     Exit Sub
                 End If
                 Dim AccessDB As XmlNode = xmlDS.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(1)
-                li = li & "<Item Name=""" & access_objectname.Text & """>"
-                li = li & "<AccountName>" & access_accountname.Text & "</AccountName>"
-                li = li & "<Company>" & access_company.Text & "</Company>"
-                li = li & "<ServerName>" & access_servername.Text & "</ServerName>"
-                li = li & "<IPAddress>" & access_ipaddress.Text & "</IPAddress>"
-                li = li & "<DatabasePath>" & access_databasepath.Text & "</DatabasePath>"
-                li = li & "<ServerUser>" & access_serveruser.Text & "</ServerUser>"
-                li = li & "<ServerPassword>" & access_serverpassword.Text & "</ServerPassword>"
-                li = li & "<DBUser>" & access_dbuser.Text & "</DBUser>"
-                li = li & "<DBPassword>" & access_dbpassword.Text & "</DBPassword>"
+                li = li & "<Item Name=""" & SecurityElement.Escape(access_objectname.Text) & """>"
+                li = li & "<AccountName>" & SecurityElement.Escape(access_accountname.Text) & "</AccountName>"
+                li = li & "<Company>" & SecurityElement.Escape(access_company.Text) & "</Company>"
+                li = li & "<ServerName>" & SecurityElement.Escape(access_servername.Text) & "</ServerName>"
+                li = li & "<IPAddress>" & SecurityElement.Escape(access_ipaddress.Text) & "</IPAddress>"
+                li = li & "<DatabasePath>" & SecurityElement.Escape(access_databasepath.Text) & "</DatabasePath>"
+                li = li & "<ServerUser>" & SecurityElement.Escape(access_serveruser.Text) & "</ServerUser>"
+                li = li & "<ServerPassword>" & SecurityElement.Escape(access_serverpassword.Text) & "</ServerPassword>"
+                li = li & "<DBUser>" & SecurityElement.Escape(access_dbuser.Text) & "</DBUser>"
+                li = li & "<DBPassword>" & SecurityElement.Escape(access_dbpassword.Text) & "</DBPassword>"
                 li = li & "</Item>"
                 AccessDB.InnerXml = AccessDB.InnerXml & li
 
@@ -338,6 +338,14 @@ Partial Public Class AddItem
 
     Private Sub Clear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Clear.Click
         ClearEmail()
+        ClearNetwork()
+        ClearWeb()
+        ClearWindows()
+        ClearServer()
+        ClearWorkstation()
+        ClearRemote()
+        ClearSQL()
+        ClearAccess()
     End Sub
     Public Sub ClearEmail()
         SaveType.SelectedIndex = 0

@@ -388,15 +388,15 @@ Partial Public Class Form1
 
         Do While xmlCount < xmlTotal
             If xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(0).ChildNodes.Item(xmlCount).Attributes.Item(0).Value = xmlItem Then
-                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(0).ChildNodes.Item(xmlCount).ChildNodes.Item(0).InnerXml = emailaccount_accountname.Text
-                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(0).ChildNodes.Item(xmlCount).ChildNodes.Item(1).InnerXml = emailaccount_emailaddress.Text
-                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(0).ChildNodes.Item(xmlCount).ChildNodes.Item(2).InnerXml = emailaccount_pop.Text
-                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(0).ChildNodes.Item(xmlCount).ChildNodes.Item(3).InnerXml = emailaccount_smtp.Text
-                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(0).ChildNodes.Item(xmlCount).ChildNodes.Item(4).InnerXml = emailaccount_popport.Text
-                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(0).ChildNodes.Item(xmlCount).ChildNodes.Item(5).InnerXml = emailaccount_smtpport.Text
-                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(0).ChildNodes.Item(xmlCount).ChildNodes.Item(6).InnerXml = emailaccount_exchange.Text
-                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(0).ChildNodes.Item(xmlCount).ChildNodes.Item(7).InnerXml = emailaccount_user.Text
-                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(0).ChildNodes.Item(xmlCount).ChildNodes.Item(8).InnerXml = emailaccount_password.Text
+                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(0).ChildNodes.Item(xmlCount).ChildNodes.Item(0).InnerText = emailaccount_accountname.Text
+                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(0).ChildNodes.Item(xmlCount).ChildNodes.Item(1).InnerText = emailaccount_emailaddress.Text
+                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(0).ChildNodes.Item(xmlCount).ChildNodes.Item(2).InnerText = emailaccount_pop.Text
+                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(0).ChildNodes.Item(xmlCount).ChildNodes.Item(3).InnerText = emailaccount_smtp.Text
+                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(0).ChildNodes.Item(xmlCount).ChildNodes.Item(4).InnerText = emailaccount_popport.Text
+                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(0).ChildNodes.Item(xmlCount).ChildNodes.Item(5).InnerText = emailaccount_smtpport.Text
+                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(0).ChildNodes.Item(xmlCount).ChildNodes.Item(6).InnerText = emailaccount_exchange.Text
+                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(0).ChildNodes.Item(xmlCount).ChildNodes.Item(7).InnerText = emailaccount_user.Text
+                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(0).ChildNodes.Item(xmlCount).ChildNodes.Item(8).InnerText = emailaccount_password.Text
 
                 Dim ECFileWriter As IO.StreamWriter
                 ECFileWriter = New IO.StreamWriter(EncryptedFile)
@@ -433,13 +433,13 @@ Partial Public Class Form1
 
         Do While xmlCount < xmlTotal
             If xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(1).ChildNodes.Item(xmlCount).Attributes.Item(0).Value = xmlItem Then
-                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(1).ChildNodes.Item(xmlCount).ChildNodes.Item(0).InnerXml = network_accountname.Text
-                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(1).ChildNodes.Item(xmlCount).ChildNodes.Item(1).InnerXml = network_company.Text
-                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(1).ChildNodes.Item(xmlCount).ChildNodes.Item(2).InnerXml = network_domain.Text
-                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(1).ChildNodes.Item(xmlCount).ChildNodes.Item(3).InnerXml = network_activedirectory.Text
-                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(1).ChildNodes.Item(xmlCount).ChildNodes.Item(4).InnerXml = network_accounttype.Text
-                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(1).ChildNodes.Item(xmlCount).ChildNodes.Item(5).InnerXml = network_user.Text
-                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(1).ChildNodes.Item(xmlCount).ChildNodes.Item(6).InnerXml = network_password.Text
+                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(1).ChildNodes.Item(xmlCount).ChildNodes.Item(0).InnerText = network_accountname.Text
+                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(1).ChildNodes.Item(xmlCount).ChildNodes.Item(1).InnerText = network_company.Text
+                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(1).ChildNodes.Item(xmlCount).ChildNodes.Item(2).InnerText = network_domain.Text
+                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(1).ChildNodes.Item(xmlCount).ChildNodes.Item(3).InnerText = network_activedirectory.Text
+                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(1).ChildNodes.Item(xmlCount).ChildNodes.Item(4).InnerText = network_accounttype.Text
+                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(1).ChildNodes.Item(xmlCount).ChildNodes.Item(5).InnerText = network_user.Text
+                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(1).ChildNodes.Item(xmlCount).ChildNodes.Item(6).InnerText = network_password.Text
 
                 Dim ECFileWriter As IO.StreamWriter
                 ECFileWriter = New IO.StreamWriter(EncryptedFile)
@@ -477,12 +477,12 @@ Partial Public Class Form1
 
         Do While xmlCount < xmlTotal
             If xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(2).ChildNodes.Item(xmlCount).Attributes.Item(0).Value = xmlItem Then
-                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(2).ChildNodes.Item(xmlCount).ChildNodes.Item(0).InnerXml = web_accountname.Text
-                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(2).ChildNodes.Item(xmlCount).ChildNodes.Item(1).InnerXml = web_url1.Text
-                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(2).ChildNodes.Item(xmlCount).ChildNodes.Item(2).InnerXml = web_url2.Text
-                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(2).ChildNodes.Item(xmlCount).ChildNodes.Item(3).InnerXml = web_url3.Text
-                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(2).ChildNodes.Item(xmlCount).ChildNodes.Item(4).InnerXml = web_user.Text
-                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(2).ChildNodes.Item(xmlCount).ChildNodes.Item(5).InnerXml = web_password.Text
+                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(2).ChildNodes.Item(xmlCount).ChildNodes.Item(0).InnerText = web_accountname.Text
+                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(2).ChildNodes.Item(xmlCount).ChildNodes.Item(1).InnerText = web_url1.Text
+                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(2).ChildNodes.Item(xmlCount).ChildNodes.Item(2).InnerText = web_url2.Text
+                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(2).ChildNodes.Item(xmlCount).ChildNodes.Item(3).InnerText = web_url3.Text
+                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(2).ChildNodes.Item(xmlCount).ChildNodes.Item(4).InnerText = web_user.Text
+                xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(2).ChildNodes.Item(xmlCount).ChildNodes.Item(5).InnerText = web_password.Text
 
                 Dim ECFileWriter As IO.StreamWriter
                 ECFileWriter = New IO.StreamWriter(EncryptedFile)

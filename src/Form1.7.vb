@@ -23,15 +23,15 @@ Partial Public Class Form1
         child1count = xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes(3).ChildNodes.Count
         Do While j < child1count
             If xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes(3).ChildNodes.Item(j).Attributes.Item(0).Value = winlabel Then
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes(3).ChildNodes.Item(j).ChildNodes.Item(0).InnerXml = windows_accountname.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes(3).ChildNodes.Item(j).ChildNodes.Item(1).InnerXml = windows_company.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes(3).ChildNodes.Item(j).ChildNodes.Item(2).InnerXml = windows_domain.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes(3).ChildNodes.Item(j).ChildNodes.Item(3).InnerXml = windows_activedirectory.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes(3).ChildNodes.Item(j).ChildNodes.Item(4).InnerXml = windows_accounttype.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes(3).ChildNodes.Item(j).ChildNodes.Item(5).InnerXml = windows_ipaddress1.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes(3).ChildNodes.Item(j).ChildNodes.Item(6).InnerXml = windows_ipaddress2.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes(3).ChildNodes.Item(j).ChildNodes.Item(7).InnerXml = windows_user.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes(3).ChildNodes.Item(j).ChildNodes.Item(8).InnerXml = windows_password.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes(3).ChildNodes.Item(j).ChildNodes.Item(0).InnerText = windows_accountname.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes(3).ChildNodes.Item(j).ChildNodes.Item(1).InnerText = windows_company.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes(3).ChildNodes.Item(j).ChildNodes.Item(2).InnerText = windows_domain.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes(3).ChildNodes.Item(j).ChildNodes.Item(3).InnerText = windows_activedirectory.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes(3).ChildNodes.Item(j).ChildNodes.Item(4).InnerText = windows_accounttype.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes(3).ChildNodes.Item(j).ChildNodes.Item(5).InnerText = windows_ipaddress1.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes(3).ChildNodes.Item(j).ChildNodes.Item(6).InnerText = windows_ipaddress2.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes(3).ChildNodes.Item(j).ChildNodes.Item(7).InnerText = windows_user.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes(3).ChildNodes.Item(j).ChildNodes.Item(8).InnerText = windows_password.Text
 
                 Dim sw As New StreamWriter(srSecFile)
                 sw.Write(Encrypt(xmlSec.InnerXml, ""))
@@ -63,15 +63,15 @@ Partial Public Class Form1
         child1count = xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes.Count
         Do While j < child1count
             If xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes.Item(j).Attributes.Item(0).Value = serverlabel Then
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes.Item(j).ChildNodes.Item(0).InnerXml = server_accountname.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes.Item(j).ChildNodes.Item(1).InnerXml = server_company.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes.Item(j).ChildNodes.Item(2).InnerXml = server_domain.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes.Item(j).ChildNodes.Item(3).InnerXml = server_activedirectory.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes.Item(j).ChildNodes.Item(4).InnerXml = server_accounttype.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes.Item(j).ChildNodes.Item(5).InnerXml = server_ipaddress1.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes.Item(j).ChildNodes.Item(6).InnerXml = server_ipaddress2.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes.Item(j).ChildNodes.Item(7).InnerXml = server_user.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes.Item(j).ChildNodes.Item(8).InnerXml = server_password.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes.Item(j).ChildNodes.Item(0).InnerText = server_accountname.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes.Item(j).ChildNodes.Item(1).InnerText = server_company.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes.Item(j).ChildNodes.Item(2).InnerText = server_domain.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes.Item(j).ChildNodes.Item(3).InnerText = server_activedirectory.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes.Item(j).ChildNodes.Item(4).InnerText = server_accounttype.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes.Item(j).ChildNodes.Item(5).InnerText = server_ipaddress1.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes.Item(j).ChildNodes.Item(6).InnerText = server_ipaddress2.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes.Item(j).ChildNodes.Item(7).InnerText = server_user.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes.Item(j).ChildNodes.Item(8).InnerText = server_password.Text
 
                 Dim sw As New StreamWriter(srSecFile)
                 sw.Write(Encrypt(xmlSec.InnerXml, ""))
@@ -103,15 +103,15 @@ Partial Public Class Form1
         child1count = xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes.Count
         Do While j < child1count
             If xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes.Item(j).Attributes.Item(0).Value = workstationlabel Then
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes.Item(j).ChildNodes.Item(0).InnerXml = workstation_accountname.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes.Item(j).ChildNodes.Item(1).InnerXml = workstation_company.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes.Item(j).ChildNodes.Item(2).InnerXml = workstation_domain.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes.Item(j).ChildNodes.Item(3).InnerXml = workstation_activedirectory.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes.Item(j).ChildNodes.Item(4).InnerXml = workstation_accounttype.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes.Item(j).ChildNodes.Item(5).InnerXml = workstation_ipaddress1.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes.Item(j).ChildNodes.Item(6).InnerXml = workstation_ipaddress2.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes.Item(j).ChildNodes.Item(7).InnerXml = workstation_user.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes.Item(j).ChildNodes.Item(8).InnerXml = workstation_password.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes.Item(j).ChildNodes.Item(0).InnerText = workstation_accountname.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes.Item(j).ChildNodes.Item(1).InnerText = workstation_company.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes.Item(j).ChildNodes.Item(2).InnerText = workstation_domain.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes.Item(j).ChildNodes.Item(3).InnerText = workstation_activedirectory.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes.Item(j).ChildNodes.Item(4).InnerText = workstation_accounttype.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes.Item(j).ChildNodes.Item(5).InnerText = workstation_ipaddress1.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes.Item(j).ChildNodes.Item(6).InnerText = workstation_ipaddress2.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes.Item(j).ChildNodes.Item(7).InnerText = workstation_user.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes.Item(j).ChildNodes.Item(8).InnerText = workstation_password.Text
 
                 Dim sw As New StreamWriter(srSecFile)
                 sw.Write(Encrypt(xmlSec.InnerXml, ""))
@@ -143,15 +143,15 @@ Partial Public Class Form1
         child1count = xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes.Count
         Do While j < child1count
             If xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes.Item(j).Attributes.Item(0).Value = remotelabel Then
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes.Item(j).ChildNodes.Item(0).InnerXml = remote_accountname.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes.Item(j).ChildNodes.Item(1).InnerXml = remote_company.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes.Item(j).ChildNodes.Item(2).InnerXml = remote_connectionapp.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes.Item(j).ChildNodes.Item(3).InnerXml = remote_ipaddress1.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes.Item(j).ChildNodes.Item(4).InnerXml = remote_ipaddress2.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes.Item(j).ChildNodes.Item(5).InnerXml = remote_terminaluser.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes.Item(j).ChildNodes.Item(6).InnerXml = remote_terminalpassword.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes.Item(j).ChildNodes.Item(7).InnerXml = remote_remoteuser.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes.Item(j).ChildNodes.Item(8).InnerXml = remote_remotepassword.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes.Item(j).ChildNodes.Item(0).InnerText = remote_accountname.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes.Item(j).ChildNodes.Item(1).InnerText = remote_company.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes.Item(j).ChildNodes.Item(2).InnerText = remote_connectionapp.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes.Item(j).ChildNodes.Item(3).InnerText = remote_ipaddress1.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes.Item(j).ChildNodes.Item(4).InnerText = remote_ipaddress2.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes.Item(j).ChildNodes.Item(5).InnerText = remote_terminaluser.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes.Item(j).ChildNodes.Item(6).InnerText = remote_terminalpassword.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes.Item(j).ChildNodes.Item(7).InnerText = remote_remoteuser.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes.Item(j).ChildNodes.Item(8).InnerText = remote_remotepassword.Text
 
                 Dim sw As New StreamWriter(srSecFile)
                 sw.Write(Encrypt(xmlSec.InnerXml, ""))
@@ -183,15 +183,15 @@ Partial Public Class Form1
         child1count = xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(0).ChildNodes.Count
         Do While j < child1count
             If xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(0).ChildNodes.Item(j).Attributes.Item(0).Value = sqllabel Then
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(0).ChildNodes.Item(j).ChildNodes.Item(0).InnerXml = sql_accountname.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(0).ChildNodes.Item(j).ChildNodes.Item(1).InnerXml = sql_company.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(0).ChildNodes.Item(j).ChildNodes.Item(2).InnerXml = sql_servername.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(0).ChildNodes.Item(j).ChildNodes.Item(3).InnerXml = sql_ipaddress.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(0).ChildNodes.Item(j).ChildNodes.Item(4).InnerXml = sql_databasename.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(0).ChildNodes.Item(j).ChildNodes.Item(5).InnerXml = sql_serveruser.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(0).ChildNodes.Item(j).ChildNodes.Item(6).InnerXml = sql_serverpassword.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(0).ChildNodes.Item(j).ChildNodes.Item(7).InnerXml = sql_sqluser.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(0).ChildNodes.Item(j).ChildNodes.Item(8).InnerXml = sql_sqlpassword.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(0).ChildNodes.Item(j).ChildNodes.Item(0).InnerText = sql_accountname.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(0).ChildNodes.Item(j).ChildNodes.Item(1).InnerText = sql_company.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(0).ChildNodes.Item(j).ChildNodes.Item(2).InnerText = sql_servername.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(0).ChildNodes.Item(j).ChildNodes.Item(3).InnerText = sql_ipaddress.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(0).ChildNodes.Item(j).ChildNodes.Item(4).InnerText = sql_databasename.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(0).ChildNodes.Item(j).ChildNodes.Item(5).InnerText = sql_serveruser.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(0).ChildNodes.Item(j).ChildNodes.Item(6).InnerText = sql_serverpassword.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(0).ChildNodes.Item(j).ChildNodes.Item(7).InnerText = sql_sqluser.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(0).ChildNodes.Item(j).ChildNodes.Item(8).InnerText = sql_sqlpassword.Text
 
                 Dim sw As New StreamWriter(srSecFile)
                 sw.Write(Encrypt(xmlSec.InnerXml, ""))
@@ -223,15 +223,15 @@ Partial Public Class Form1
         child1count = xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(1).ChildNodes.Count
         Do While j < child1count
             If xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(1).ChildNodes.Item(j).Attributes.Item(0).Value = accesslabel Then
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(1).ChildNodes.Item(j).ChildNodes.Item(0).InnerXml = access_accountname.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(1).ChildNodes.Item(j).ChildNodes.Item(1).InnerXml = access_company.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(1).ChildNodes.Item(j).ChildNodes.Item(2).InnerXml = access_servername.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(1).ChildNodes.Item(j).ChildNodes.Item(3).InnerXml = access_ipaddress.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(1).ChildNodes.Item(j).ChildNodes.Item(4).InnerXml = access_databasepath.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(1).ChildNodes.Item(j).ChildNodes.Item(5).InnerXml = access_serveruser.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(1).ChildNodes.Item(j).ChildNodes.Item(6).InnerXml = access_serverpassword.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(1).ChildNodes.Item(j).ChildNodes.Item(7).InnerXml = access_dbuser.Text
-                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(1).ChildNodes.Item(j).ChildNodes.Item(8).InnerXml = access_dbpassword.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(1).ChildNodes.Item(j).ChildNodes.Item(0).InnerText = access_accountname.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(1).ChildNodes.Item(j).ChildNodes.Item(1).InnerText = access_company.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(1).ChildNodes.Item(j).ChildNodes.Item(2).InnerText = access_servername.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(1).ChildNodes.Item(j).ChildNodes.Item(3).InnerText = access_ipaddress.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(1).ChildNodes.Item(j).ChildNodes.Item(4).InnerText = access_databasepath.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(1).ChildNodes.Item(j).ChildNodes.Item(5).InnerText = access_serveruser.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(1).ChildNodes.Item(j).ChildNodes.Item(6).InnerText = access_serverpassword.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(1).ChildNodes.Item(j).ChildNodes.Item(7).InnerText = access_dbuser.Text
+                xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(1).ChildNodes.Item(j).ChildNodes.Item(8).InnerText = access_dbpassword.Text
                 Dim sw As New StreamWriter(srSecFile)
                 sw.Write(Encrypt(xmlSec.InnerXml, ""))
                 sw.Flush()

@@ -62,15 +62,15 @@ Partial Public Class Form1
                         While nI < nCount
                             If sectionNode.ChildNodes.Item(nI).Attributes.Item(0).Value = sSectionName Then
                                 emailaccount_Header.Text = "Email Account: " & sSectionName
-                                emailaccount_accountname.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(0).InnerXml
-                                emailaccount_emailaddress.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(1).InnerXml
-                                emailaccount_pop.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(2).InnerXml
-                                emailaccount_smtp.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(3).InnerXml
-                                emailaccount_popport.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(4).InnerXml
-                                emailaccount_smtpport.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(5).InnerXml
-                                emailaccount_exchange.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(6).InnerXml
-                                emailaccount_user.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(7).InnerXml
-                                emailaccount_password.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(8).InnerXml
+                                emailaccount_accountname.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(0).InnerText
+                                emailaccount_emailaddress.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(1).InnerText
+                                emailaccount_pop.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(2).InnerText
+                                emailaccount_smtp.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(3).InnerText
+                                emailaccount_popport.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(4).InnerText
+                                emailaccount_smtpport.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(5).InnerText
+                                emailaccount_exchange.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(6).InnerText
+                                emailaccount_user.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(7).InnerText
+                                emailaccount_password.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(8).InnerText
                                 Exit While
                             End If
                             nI = nI + 1
@@ -101,13 +101,13 @@ Partial Public Class Form1
                         While nI < nCount
                             If sectionNode.ChildNodes.Item(nI).Attributes.Item(0).Value = sSectionName Then
                                 network_header.Text = "Network Account: " & sSectionName
-                                network_accountname.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(0).InnerXml
-                                network_company.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(1).InnerXml
-                                network_domain.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(2).InnerXml
-                                network_activedirectory.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(3).InnerXml
-                                network_accounttype.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(4).InnerXml
-                                network_user.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(5).InnerXml
-                                network_password.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(6).InnerXml
+                                network_accountname.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(0).InnerText
+                                network_company.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(1).InnerText
+                                network_domain.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(2).InnerText
+                                network_activedirectory.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(3).InnerText
+                                network_accounttype.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(4).InnerText
+                                network_user.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(5).InnerText
+                                network_password.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(6).InnerText
                                 Exit While
                             End If
                             nI = nI + 1
@@ -138,12 +138,12 @@ Partial Public Class Form1
                         While nI < nCount
                             If sectionNode.ChildNodes.Item(nI).Attributes.Item(0).Value = sSectionName Then
                                 web_header.Text = "Web Account: " & sSectionName
-                                web_accountname.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(0).InnerXml
-                                web_url1.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(1).InnerXml
-                                web_url2.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(2).InnerXml
-                                web_url3.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(3).InnerXml
-                                web_user.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(4).InnerXml
-                                web_password.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(5).InnerXml
+                                web_accountname.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(0).InnerText
+                                web_url1.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(1).InnerText
+                                web_url2.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(2).InnerText
+                                web_url3.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(3).InnerText
+                                web_user.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(4).InnerText
+                                web_password.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(5).InnerText
                                 Exit While
                             End If
                             nI = nI + 1
@@ -174,15 +174,15 @@ Partial Public Class Form1
                         While nI < nCount
                             If sectionNode.ChildNodes.Item(nI).Attributes.Item(0).Value = sSectionName Then
                                 windows_header.Text = "Windows Account: " & sSectionName
-                                windows_accountname.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(0).InnerXml
-                                windows_company.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(1).InnerXml
-                                windows_domain.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(2).InnerXml
-                                windows_activedirectory.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(3).InnerXml
-                                windows_accounttype.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(4).InnerXml
-                                windows_ipaddress1.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(5).InnerXml
-                                windows_ipaddress2.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(6).InnerXml
-                                windows_user.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(7).InnerXml
-                                windows_password.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(8).InnerXml
+                                windows_accountname.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(0).InnerText
+                                windows_company.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(1).InnerText
+                                windows_domain.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(2).InnerText
+                                windows_activedirectory.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(3).InnerText
+                                windows_accounttype.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(4).InnerText
+                                windows_ipaddress1.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(5).InnerText
+                                windows_ipaddress2.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(6).InnerText
+                                windows_user.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(7).InnerText
+                                windows_password.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(8).InnerText
                                 Exit While
                             End If
                             nI = nI + 1
@@ -213,15 +213,15 @@ Partial Public Class Form1
                         While nI < nCount
                             If sectionNode.ChildNodes.Item(nI).Attributes.Item(0).Value = sSectionName Then
                                 server_header.Text = "Server Account: " & sSectionName
-                                server_accountname.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(0).InnerXml
-                                server_company.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(1).InnerXml
-                                server_domain.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(2).InnerXml
-                                server_activedirectory.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(3).InnerXml
-                                server_accounttype.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(4).InnerXml
-                                server_ipaddress1.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(5).InnerXml
-                                server_ipaddress2.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(6).InnerXml
-                                server_user.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(7).InnerXml
-                                server_password.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(8).InnerXml
+                                server_accountname.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(0).InnerText
+                                server_company.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(1).InnerText
+                                server_domain.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(2).InnerText
+                                server_activedirectory.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(3).InnerText
+                                server_accounttype.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(4).InnerText
+                                server_ipaddress1.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(5).InnerText
+                                server_ipaddress2.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(6).InnerText
+                                server_user.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(7).InnerText
+                                server_password.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(8).InnerText
                                 Exit While
                             End If
                             nI = nI + 1
@@ -251,15 +251,15 @@ Partial Public Class Form1
                         While nI < nCount
                             If sectionNode.ChildNodes.Item(nI).Attributes.Item(0).Value = sSectionName Then
                                 workstation_header.Text = "Workstation Account: " & sSectionName
-                                workstation_accountname.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(0).InnerXml
-                                workstation_company.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(1).InnerXml
-                                workstation_domain.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(2).InnerXml
-                                workstation_activedirectory.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(3).InnerXml
-                                workstation_accounttype.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(4).InnerXml
-                                workstation_ipaddress1.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(5).InnerXml
-                                workstation_ipaddress2.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(6).InnerXml
-                                workstation_user.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(7).InnerXml
-                                workstation_password.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(8).InnerXml
+                                workstation_accountname.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(0).InnerText
+                                workstation_company.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(1).InnerText
+                                workstation_domain.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(2).InnerText
+                                workstation_activedirectory.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(3).InnerText
+                                workstation_accounttype.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(4).InnerText
+                                workstation_ipaddress1.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(5).InnerText
+                                workstation_ipaddress2.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(6).InnerText
+                                workstation_user.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(7).InnerText
+                                workstation_password.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(8).InnerText
                                 Exit While
                             End If
                             nI = nI + 1
@@ -289,15 +289,15 @@ Partial Public Class Form1
                         While nI < nCount
                             If sectionNode.ChildNodes.Item(nI).Attributes.Item(0).Value = sSectionName Then
                                 remote_header.Text = "Remote Account: " & sSectionName
-                                remote_accountname.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(0).InnerXml
-                                remote_company.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(1).InnerXml
-                                remote_connectionapp.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(2).InnerXml
-                                remote_ipaddress1.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(3).InnerXml
-                                remote_ipaddress2.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(4).InnerXml
-                                remote_terminaluser.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(5).InnerXml
-                                remote_terminalpassword.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(6).InnerXml
-                                remote_remoteuser.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(7).InnerXml
-                                remote_remotepassword.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(8).InnerXml
+                                remote_accountname.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(0).InnerText
+                                remote_company.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(1).InnerText
+                                remote_connectionapp.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(2).InnerText
+                                remote_ipaddress1.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(3).InnerText
+                                remote_ipaddress2.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(4).InnerText
+                                remote_terminaluser.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(5).InnerText
+                                remote_terminalpassword.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(6).InnerText
+                                remote_remoteuser.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(7).InnerText
+                                remote_remotepassword.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(8).InnerText
                                 Exit While
                             End If
                             nI = nI + 1
@@ -327,15 +327,15 @@ Partial Public Class Form1
                         While nI < nCount
                             If sectionNode.ChildNodes.Item(nI).Attributes.Item(0).Value = sSectionName Then
                                 sql_header.Text = "SQL Account: " & sSectionName
-                                sql_accountname.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(0).InnerXml
-                                sql_company.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(1).InnerXml
-                                sql_servername.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(2).InnerXml
-                                sql_ipaddress.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(3).InnerXml
-                                sql_databasename.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(4).InnerXml
-                                sql_serveruser.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(5).InnerXml
-                                sql_serverpassword.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(6).InnerXml
-                                sql_sqluser.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(7).InnerXml
-                                sql_sqlpassword.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(8).InnerXml
+                                sql_accountname.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(0).InnerText
+                                sql_company.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(1).InnerText
+                                sql_servername.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(2).InnerText
+                                sql_ipaddress.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(3).InnerText
+                                sql_databasename.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(4).InnerText
+                                sql_serveruser.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(5).InnerText
+                                sql_serverpassword.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(6).InnerText
+                                sql_sqluser.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(7).InnerText
+                                sql_sqlpassword.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(8).InnerText
                                 Exit While
                             End If
                             nI = nI + 1
@@ -365,15 +365,15 @@ Partial Public Class Form1
                         While nI < nCount
                             If sectionNode.ChildNodes.Item(nI).Attributes.Item(0).Value = sSectionName Then
                                 access_header.Text = "Access Account: " & sSectionName
-                                access_accountname.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(0).InnerXml
-                                access_company.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(1).InnerXml
-                                access_servername.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(2).InnerXml
-                                access_ipaddress.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(3).InnerXml
-                                access_databasepath.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(4).InnerXml
-                                access_serveruser.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(5).InnerXml
-                                access_serverpassword.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(6).InnerXml
-                                access_dbuser.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(7).InnerXml
-                                access_dbpassword.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(8).InnerXml
+                                access_accountname.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(0).InnerText
+                                access_company.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(1).InnerText
+                                access_servername.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(2).InnerText
+                                access_ipaddress.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(3).InnerText
+                                access_databasepath.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(4).InnerText
+                                access_serveruser.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(5).InnerText
+                                access_serverpassword.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(6).InnerText
+                                access_dbuser.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(7).InnerText
+                                access_dbpassword.Text = sectionNode.ChildNodes.Item(nI).ChildNodes.Item(8).InnerText
                                 Exit While
                             End If
                             nI = nI + 1

@@ -29,83 +29,97 @@ Partial Public Class Form1
 
                 Dim ns As NetworkStream = myReceiver.GetStream()
                 ReDim rxbuffer(myReceiver.ReceiveBufferSize)
-                Dim bytesRead As Integer = ns.Read(rxbuffer, 0, myReceiver.ReceiveBufferSize)
+                Try
+                    Dim received As New IO.MemoryStream
+                    Dim bytesRead As Integer = ns.Read(rxbuffer, 0, myReceiver.ReceiveBufferSize)
 
-                '   --- Read Data
-                incData = System.Text.ASCIIEncoding.ASCII.GetString(rxbuffer, 0, bytesRead)
+                    '   --- Read Data, all of it: the sender closes the connection after the last byte
+                    Do While bytesRead > 0
+                        received.Write(rxbuffer, 0, bytesRead)
+                        bytesRead = ns.Read(rxbuffer, 0, myReceiver.ReceiveBufferSize)
+                    Loop
+                    incData = System.Text.ASCIIEncoding.ASCII.GetString(received.ToArray())
 
-                MessageOK = False
-                Dim destObject, destType As Integer
-                strtmp = ""
-                If incData.Length > 0 Then
-                    Dim b As String = ""
-                    Dim doc As New Xml.XmlDocument()
-                    doc.XmlResolver = Nothing
-                    doc.LoadXml(incData)
+                    MessageOK = False
+                    Dim destObject, destType As Integer
+                    strtmp = ""
+                    If incData.Length > 0 Then
+                        Dim b As String = ""
+                        Dim doc As New Xml.XmlDocument()
+                        doc.XmlResolver = Nothing
+                        doc.LoadXml(incData)
 
-                    b = "Another copy of IPKeeper on another computer is trying to send you data. " &
-                         vbCrLf & vbCrLf
-                    b = b & "DETAIL ABOUT DATA BEING TRANSFERED:" & vbCrLf & vbCrLf
-                    b = b & "Source Computer Name:  " & doc.ChildNodes.Item(0).ChildNodes.Item(0).InnerXml & vbCrLf
-                    b = b & "Source Computer IP:  " & doc.ChildNodes.Item(0).ChildNodes.Item(1).InnerXml & vbCrLf
-                    destObject = CInt(doc.ChildNodes.Item(0).ChildNodes.Item(2).InnerXml)
-                    destType = CInt(doc.ChildNodes.Item(0).ChildNodes.Item(3).InnerXml)
+                        b = "Another copy of IPKeeper on another computer is trying to send you data. " &
+                             vbCrLf & vbCrLf
+                        b = b & "DETAIL ABOUT DATA BEING TRANSFERED:" & vbCrLf & vbCrLf
+                        b = b & "Source Computer Name:  " & doc.ChildNodes.Item(0).ChildNodes.Item(0).InnerXml & vbCrLf
+                        b = b & "Source Computer IP:  " & doc.ChildNodes.Item(0).ChildNodes.Item(1).InnerXml & vbCrLf
+                        destObject = CInt(doc.ChildNodes.Item(0).ChildNodes.Item(2).InnerXml)
+                        destType = CInt(doc.ChildNodes.Item(0).ChildNodes.Item(3).InnerXml)
 
-                    Select Case CStr(destObject) & CStr(destType)
-                        Case "00" : b = b & "Object Group: Password Object" & vbCrLf & "Object Type: Email Account" & vbCrLf
-                        Case "01" : b = b & "Object Group: Password Object" & vbCrLf & "Object Type: Network Account" & vbCrLf
-                        Case "02" : b = b & "Object Group: Password Object" & vbCrLf & "Object Type: Web Account" & vbCrLf
-                        Case "03" : b = b & "Object Group: Password Object" & vbCrLf & "Object Type: Windows Account" & vbCrLf
-                        Case "10" : b = b & "Object Group: Hardwarae Object" & vbCrLf & "Object Type: Server Account" & vbCrLf
-                        Case "11" : b = b & "Object Group: Hardwarae Object" & vbCrLf & "Object Type: Workstation Account" & vbCrLf
-                        Case "12" : b = b & "Object Group: Hardwarae Object" & vbCrLf & "Object Type: Remote System Account" & vbCrLf
-                        Case "20" : b = b & "Object Group: Database Object" & vbCrLf & "Object Type: SQL Server Account" & vbCrLf
-                        Case "21" : b = b & "Object Group: Database Object" & vbCrLf & "Object Type: Access Account" & vbCrLf
-                    End Select
+                        Select Case CStr(destObject) & CStr(destType)
+                            Case "00" : b = b & "Object Group: Password Object" & vbCrLf & "Object Type: Email Account" & vbCrLf
+                            Case "01" : b = b & "Object Group: Password Object" & vbCrLf & "Object Type: Network Account" & vbCrLf
+                            Case "02" : b = b & "Object Group: Password Object" & vbCrLf & "Object Type: Web Account" & vbCrLf
+                            Case "03" : b = b & "Object Group: Password Object" & vbCrLf & "Object Type: Windows Account" & vbCrLf
+                            Case "10" : b = b & "Object Group: Hardwarae Object" & vbCrLf & "Object Type: Server Account" & vbCrLf
+                            Case "11" : b = b & "Object Group: Hardwarae Object" & vbCrLf & "Object Type: Workstation Account" & vbCrLf
+                            Case "12" : b = b & "Object Group: Hardwarae Object" & vbCrLf & "Object Type: Remote System Account" & vbCrLf
+                            Case "20" : b = b & "Object Group: Database Object" & vbCrLf & "Object Type: SQL Server Account" & vbCrLf
+                            Case "21" : b = b & "Object Group: Database Object" & vbCrLf & "Object Type: Access Account" & vbCrLf
+                        End Select
 
-                    b = b & vbCrLf
-                    b = b & "Would you like to accept?"
+                        b = b & vbCrLf
+                        b = b & "Would you like to accept?"
 
-                    strtmp = Decrypt(doc.ChildNodes.Item(0).ChildNodes.Item(4).InnerXml, "")
-
-                    If StartUp.OptionsForm.PromptOn.Checked Then
-                        If MsgBox(b, MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-                            MessageOK = True
-                        Else
-                            MessageOK = False
-                        End If
-                    Else
-                        MessageOK = True
-                    End If
-
-                    If MessageOK Then
-                        ' Append data to the file
-                        Dim myFile As String = Application.StartupPath & "\Secure.enc"
-                        Dim objReader As New System.IO.StreamReader(myFile)
-                        doc.LoadXml(Decrypt(objReader.ReadToEnd(), ""))
-                        objReader.Close()
-
-                        Dim nod As Xml.XmlNode = doc.ChildNodes(1).ChildNodes(1).ChildNodes(destObject).ChildNodes(destType)
-
-                        nod.InnerXml = nod.InnerXml & strtmp
-
-                        System.IO.File.Delete(myFile)
-                        Dim sw As New System.IO.StreamWriter(myFile)
-
-                        sw.Write(Encrypt(doc.InnerXml, ""))
-                        sw.Flush()
-                        sw.Close()
+                        strtmp = Decrypt(doc.ChildNodes.Item(0).ChildNodes.Item(4).InnerXml, "")
 
                         If StartUp.OptionsForm.PromptOn.Checked Then
-                            MsgBox("Press 'Refresh TreeView' button to see the newly added item")
+                            If MsgBox(b, MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+                                MessageOK = True
+                            Else
+                                MessageOK = False
+                            End If
+                        Else
+                            MessageOK = True
+                        End If
+
+                        If MessageOK Then
+                            ' Append data to the file
+                            Dim myFile As String = Application.StartupPath & "\Secure.enc"
+                            Dim objReader As New System.IO.StreamReader(myFile)
+                            doc.LoadXml(Decrypt(objReader.ReadToEnd(), ""))
+                            objReader.Close()
+
+                            Dim nod As Xml.XmlNode = doc.ChildNodes(1).ChildNodes(1).ChildNodes(destObject).ChildNodes(destType)
+
+                            ' The record joins the list as one parsed Item with its Name, never as raw markup
+                            Dim record As New Xml.XmlDocument()
+                            record.XmlResolver = Nothing
+                            record.LoadXml(strtmp)
+                            If record.DocumentElement.Name <> "Item" OrElse Not record.DocumentElement.HasAttribute("Name") Then Throw New Xml.XmlException("The data is not a record")
+                            nod.AppendChild(doc.ImportNode(record.DocumentElement, True))
+
+                            System.IO.File.Delete(myFile)
+                            Dim sw As New System.IO.StreamWriter(myFile)
+
+                            sw.Write(Encrypt(doc.InnerXml, ""))
+                            sw.Flush()
+                            sw.Close()
+
+                            If StartUp.OptionsForm.PromptOn.Checked Then
+                                MsgBox("Press 'Refresh TreeView' button to see the newly added item")
+                            End If
+
                         End If
 
                     End If
-
-                End If
-
-                myReceiver.Close()
-                registeredListener.Stop()
+                Catch ex As Exception
+                    ' A packet that can't be read, or that names no list of this store, is dropped
+                Finally
+                    myReceiver.Close()
+                    registeredListener.Stop()
+                End Try
 
                 Array.Clear(rxbuffer, 0, rxbuffer.Length)
 
@@ -144,7 +158,9 @@ Partial Public Class Form1
 
         Catch ex As Exception
             ex.ToString()
-
+            MsgBox("Error Sending Message")
+        Finally
+            myTranmitter.Close()
         End Try
 
     End Sub

@@ -40,6 +40,7 @@ Public Class Transfer
         ipEntry = System.Net.Dns.GetHostByName(strHostName)
         ipAddresses = ipEntry.AddressList
         For iTel = 0 To ipAddresses.GetUpperBound(0)
+            If iTel > 0 Then Data += ", "
             Data += ipAddresses(iTel).ToString
         Next
         Data += "</SoruceIPAddress>"

@@ -13,32 +13,35 @@ Public Class RecordTests
         {8, "Panel_sql", "sql_update", "ssql_delete", "SQL Account", 2, 0},
         {9, "Panel_access", "access_update", "access_delete", "Access Account", 2, 1}}
 
+    ' Text as a password or a URL may hold it, which the store must keep as text, not as markup.
+    Public Const Markup As String = " <&amp;> & ""'"
+
     <Theory, MemberData(NameOf(Kinds))>
     Public Sub NewItemSavesEachKindAndTheTreeShowsItWithAllItsFields(ByVal Kind As Integer, ByVal Panel As String, ByVal Update As String, ByVal Delete As String, ByVal Header As String, ByVal Group As Integer, ByVal Index As Integer)
         NewProgram()
-        Assert.Equal({"Your new object has been saved"}, AddRecord(Kind, Panel))
+        Assert.Equal({"Your new object has been saved"}, AddRecord(Kind, Panel, Markup))
 
         Dim Node As TreeNode = Category(Group, Index)
         Assert.EndsWith("(1)", Node.Text)
         Dim Name As String = Node.Nodes(0).Text
-        Assert.EndsWith("_objectname", Name)
+        Assert.EndsWith("_objectname" & Markup, Name)
         MouseDownOn(Node.Nodes(0), MouseButtons.Left)
 
         Dim Shown As Control = Field(StartUp.MainForm, Panel)
         Assert.True(Shown.Visible)
         Assert.Equal(Header & ": " & Name, Shown.Controls.OfType(Of Label)().Single(Function(Label) Label.Name.ToLower().EndsWith("_header")).Text)
         For Each Box As TextBox In TextBoxesIn(Shown)
-            Assert.Equal(Box.Name.ToLower(), Box.Text.ToLower())
+            Assert.Equal((Box.Name & Markup).ToLower(), Box.Text.ToLower())
         Next
     End Sub
 
     <Theory, MemberData(NameOf(Kinds))>
     Public Sub UpdateSavesEveryFieldOfEachKind(ByVal Kind As Integer, ByVal Panel As String, ByVal Update As String, ByVal Delete As String, ByVal Header As String, ByVal Group As Integer, ByVal Index As Integer)
         NewProgram()
-        AddRecord(Kind, Panel)
+        AddRecord(Kind, Panel, Markup)
         MouseDownOn(Category(Group, Index).Nodes(0), MouseButtons.Left)
         For Each Box As TextBox In TextBoxesIn(Field(StartUp.MainForm, Panel))
-            Box.Text = "new " & Box.Name
+            Box.Text = "new " & Box.Name & Markup
         Next
         Click(Field(StartUp.MainForm, Update))
 
@@ -46,7 +49,7 @@ Public Class RecordTests
         Assert.False(Field(StartUp.MainForm, Panel).Visible)
         MouseDownOn(Category(Group, Index).Nodes(0), MouseButtons.Left)
         For Each Box As TextBox In TextBoxesIn(Field(StartUp.MainForm, Panel))
-            Assert.Equal("new " & Box.Name, Box.Text)
+            Assert.Equal("new " & Box.Name & Markup, Box.Text)
         Next
     End Sub
 

@@ -97,15 +97,15 @@ Module Ui
 
     ''' <summary>
     ''' Adds a record of the kind at that index of AddItem's list through "New Item...", each field
-    ''' holding its text box's name; returns the messages that Save gave.
+    ''' holding its text box's name and Suffix; returns the messages that Save gave.
     ''' </summary>
-    Public Function AddRecord(ByVal Kind As Integer, ByVal Panel As String) As List(Of String)
+    Public Function AddRecord(ByVal Kind As Integer, ByVal Panel As String, Optional ByVal Suffix As String = "") As List(Of String)
         Dim Saved As List(Of String) = Nothing
         Answering(DialogResult.OK, Sub() Click(StartUp.MainForm.Button1),
             Sub(Dialog)
                 StartUp.AddItemForm.SaveType.SelectedIndex = Kind
                 For Each Box As TextBox In TextBoxesIn(Field(StartUp.AddItemForm, Panel))
-                    Box.Text = Box.Name
+                    Box.Text = Box.Name & Suffix
                 Next
                 Saved = Answering(DialogResult.OK, Sub() Click(StartUp.AddItemForm.Save))
             End Sub)
