@@ -115,7 +115,7 @@ Partial Public Class Form1
 
                     End If
                 Catch ex As Exception
-                    ' A packet that can't be read, or that names no list of this store, is dropped
+                    ' A packet that can't be read, names no list of this store or carries no single record is dropped
                 Finally
                     myReceiver.Close()
                     registeredListener.Stop()
