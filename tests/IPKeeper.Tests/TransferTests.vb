@@ -108,14 +108,17 @@ Public Class TransferTests
         Threading.Thread.Sleep(200)
     End Sub
 
-    ''' <summary>The SQL Server records of Secure.enc once there are Count of them, or after 10 s.</summary>
+    ''' <summary>
+    ''' The SQL Server records of Secure.enc once there are Count of them, or after 10 s; a read that
+    ''' meets the file while the listener writes it is tried again.
+    ''' </summary>
     Private Function WaitForItems(ByVal Count As Integer) As XmlNodeList
         Dim Items As XmlNodeList = Nothing
         For Waited As Integer = 0 To 10000 Step 100
             Try
                 Items = SecureXml().SelectNodes("//SQLServerDatabase/Item")
                 If Items.Count = Count Then Exit For
-            Catch Reading As Exception When TypeOf Reading Is IOException OrElse TypeOf Reading Is FormatException OrElse TypeOf Reading Is Security.Cryptography.CryptographicException
+            Catch WrittenMeanwhile As Exception
             End Try
             Threading.Thread.Sleep(100)
         Next
