@@ -1,8 +1,13 @@
 Option Explicit On 
 Option Strict On
 
+Imports VB = Microsoft.VisualBasic
 Imports System.Drawing
 Imports System.Data.OleDb
+Imports System.Data.SqlClient
+Imports System.Drawing.Text
+Imports System.Drawing.Drawing2D
+Imports System.Drawing.Imaging
 
 Imports System.Threading
 Imports System.Net.Sockets
