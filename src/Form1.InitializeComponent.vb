@@ -224,7 +224,7 @@ Partial Public Class Form1
         Me.Label74 = New System.Windows.Forms.Label
         Me.sql_databasename = New System.Windows.Forms.TextBox
         Me.Label75 = New System.Windows.Forms.Label
-        Me.ssql_delete = New System.Windows.Forms.Button
+        Me.sql_delete = New System.Windows.Forms.Button
         Me.sql_update = New System.Windows.Forms.Button
         Me.PictureBox17 = New System.Windows.Forms.PictureBox
         Me.sql_header = New System.Windows.Forms.Label
@@ -2176,7 +2176,7 @@ Partial Public Class Form1
         Me.Panel_sql.Controls.Add(Me.GroupBox24)
         Me.Panel_sql.Controls.Add(Me.GroupBox25)
         Me.Panel_sql.Controls.Add(Me.GroupBox26)
-        Me.Panel_sql.Controls.Add(Me.ssql_delete)
+        Me.Panel_sql.Controls.Add(Me.sql_delete)
         Me.Panel_sql.Controls.Add(Me.sql_update)
         Me.Panel_sql.Controls.Add(Me.PictureBox17)
         Me.Panel_sql.Controls.Add(Me.sql_header)
@@ -2393,16 +2393,16 @@ Partial Public Class Form1
         Me.Label75.TabIndex = 4
         Me.Label75.Text = "Database Name"
         '
-        'ssql_delete
+        'sql_delete
         '
-        Me.ssql_delete.Image = CType(resources.GetObject("ssql_delete.Image"), System.Drawing.Image)
-        Me.ssql_delete.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.ssql_delete.Location = New System.Drawing.Point(16, 336)
-        Me.ssql_delete.Name = "ssql_delete"
-        Me.ssql_delete.Size = New System.Drawing.Size(80, 24)
-        Me.ssql_delete.TabIndex = 19
-        Me.ssql_delete.Text = "Delete"
-        Me.ssql_delete.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.sql_delete.Image = CType(resources.GetObject("sql_delete.Image"), System.Drawing.Image)
+        Me.sql_delete.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.sql_delete.Location = New System.Drawing.Point(16, 336)
+        Me.sql_delete.Name = "sql_delete"
+        Me.sql_delete.Size = New System.Drawing.Size(80, 24)
+        Me.sql_delete.TabIndex = 19
+        Me.sql_delete.Text = "Delete"
+        Me.sql_delete.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'sql_update
         '

@@ -305,7 +305,7 @@ Partial Public Class Form1
         DoDelete(Replace(remote_header.Text, "Remote Account: ", ""), 1, 2)
     End Sub
 
-    Private Sub ssql_delete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ssql_delete.Click
+    Private Sub sql_delete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sql_delete.Click
         DoDelete(Replace(sql_header.Text, "SQL Account: ", ""), 2, 0)
     End Sub
 

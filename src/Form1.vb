@@ -45,8 +45,8 @@ Partial Public Class Form1
     Friend WithEvents Button8 As System.Windows.Forms.Button
     Friend WithEvents sql_serveruser As System.Windows.Forms.TextBox
     ''' <summary>
-    ''' Per the description, this tree is where each record is listed under its company. The update,
-    ''' rename, transfer and delete buttons on each panel act on records held here.
+    ''' The tree where each record is listed under its kind. The update, rename, transfer and
+    ''' delete buttons on each panel act on the record chosen here.
     ''' </summary>
     Friend WithEvents ExplorerTree As System.Windows.Forms.TreeView
     Friend WithEvents Panel_remote As System.Windows.Forms.Panel
@@ -154,12 +154,7 @@ Partial Public Class Form1
     Friend WithEvents access_company As System.Windows.Forms.TextBox
     Friend WithEvents PictureBox14 As System.Windows.Forms.PictureBox
     Friend WithEvents access_accountname As System.Windows.Forms.TextBox
-    ''' <summary>
-    ''' This one is spelled ssql_delete, unlike the other sql_ controls. Any Handles clause or other
-    ''' reference must use this exact name, and renaming the field means updating every such
-    ''' reference.
-    ''' </summary>
-    Friend WithEvents ssql_delete As System.Windows.Forms.Button
+    Friend WithEvents sql_delete As System.Windows.Forms.Button
     Friend WithEvents windows_ipaddress2 As System.Windows.Forms.TextBox
     Friend WithEvents Label81 As System.Windows.Forms.Label
     Friend WithEvents sql_update As System.Windows.Forms.Button

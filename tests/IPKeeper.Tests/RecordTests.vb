@@ -10,7 +10,7 @@ Public Class RecordTests
         {5, "panel_server", "server_update", "server_delete", "Server Account", 1, 0},
         {6, "Panel_workstation", "workstation_update", "workstation_delete", "Workstation Account", 1, 1},
         {7, "Panel_remote", "remote_update", "remote_delete", "Remote Account", 1, 2},
-        {8, "Panel_sql", "sql_update", "ssql_delete", "SQL Account", 2, 0},
+        {8, "Panel_sql", "sql_update", "sql_delete", "SQL Account", 2, 0},
         {9, "Panel_access", "access_update", "access_delete", "Access Account", 2, 1}}
 
     ' Text as a password or a URL may hold it, which the store must keep as text, not as markup.
