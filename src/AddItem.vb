@@ -17,7 +17,7 @@ Partial Public Class AddItem
         Me.Close()
     End Sub
 
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveType.SelectedIndexChanged
+    Private Sub SaveType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveType.SelectedIndexChanged
         If Len(SaveType.Text) > 0 Then
             Select Case SaveType.Text
                 Case "Password Objects - Email Account"

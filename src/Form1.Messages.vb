@@ -19,10 +19,10 @@ Partial Public Class Form1
 
                 Dim myReceiver As New System.Net.Sockets.TcpClient
 
-                Dim myPortOut As Integer
-                myPortOut = StartUp.OptionsForm.PortIn.Text
+                Dim myPortIn As Integer
+                myPortIn = StartUp.OptionsForm.PortIn.Text
 
-                Dim registeredListener As New TcpListener(myPortOut)
+                Dim registeredListener As New TcpListener(myPortIn)
                 registeredListener.Start()
 
                 myReceiver = registeredListener.AcceptTcpClient

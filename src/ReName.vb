@@ -11,8 +11,8 @@ Public Class ReName
     End Sub
 
     Private Sub ReName_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim ObjectName, Var1, Var2 As String
-        StartUp.TransferForm.GetXML_1_2(Var1, Var2, ObjectName)
+        Dim ObjectName, ObjectFirst, ObjectSecond As String
+        StartUp.TransferForm.GetShownObject(ObjectFirst, ObjectSecond, ObjectName)
         NewName.Text = ObjectName
         NewName.Focus()
     End Sub
@@ -28,8 +28,8 @@ Public Class ReName
             Exit Sub
         End If
 
-        Dim ObjectName, Var1, Var2 As String
-        StartUp.TransferForm.GetXML_1_2(Var1, Var2, ObjectName)
+        Dim ObjectName, ObjectFirst, ObjectSecond As String
+        StartUp.TransferForm.GetShownObject(ObjectFirst, ObjectSecond, ObjectName)
 
         Dim EncryptedFile As String = Application.StartupPath & "\Secure.enc"
         Dim ECFile As IO.StreamReader
@@ -40,7 +40,7 @@ Public Class ReName
         xmlDoc.LoadXml(Decrypt(ECFile.ReadToEnd, ""))
         ECFile.Close()
 
-        For Each xmlItem As Xml.XmlNode In xmlDoc.ChildNodes.Item(1).ChildNodes.Item(1).ChildNodes.Item(Var1).ChildNodes.Item(Var2).ChildNodes
+        For Each xmlItem As Xml.XmlNode In xmlDoc.ChildNodes.Item(1).ChildNodes.Item(1).ChildNodes.Item(ObjectFirst).ChildNodes.Item(ObjectSecond).ChildNodes
             If xmlItem.Attributes.Item(0).Value = ObjectName Then
                 xmlItem.Attributes.Item(0).Value = NewName.Text
                 Exit For

@@ -28,9 +28,9 @@ Public Class Transfer
         Dim ipEntry As IPHostEntry
         Dim iTel As Integer
         Dim ipAddresses() As IPAddress
-        Dim ObjectName, Var1, Var2 As String
+        Dim ObjectName, ObjectFirst, ObjectSecond As String
         Dim Data As String = ""
-        GetXML_1_2(Var1, Var2, ObjectName)
+        GetShownObject(ObjectFirst, ObjectSecond, ObjectName)
         Data = "<Packet>"
         Data += "<SoruceName>"
         Data += System.Net.Dns.GetHostName
@@ -45,65 +45,65 @@ Public Class Transfer
         Next
         Data += "</SoruceIPAddress>"
         Data += "<ObjectFirst>"
-        Data += Var1
+        Data += ObjectFirst
         Data += "</ObjectFirst>"
         Data += "<ObjectSecond>"
-        Data += Var2
+        Data += ObjectSecond
         Data += "</ObjectSecond>"
         Data += "<Data>"
-        Data += Me.GetXMLDataToTransfer(Var1, Var2, ObjectName)
+        Data += Me.GetXMLDataToTransfer(ObjectFirst, ObjectSecond, ObjectName)
         Data += "</Data>"
         Data += "</Packet>"
         StartUp.MainForm.SendMessage(Target.Text, Port1.Text, Data)
         Me.Close()
     End Sub
-    Function GetXML_1_2(ByRef Var1 As String, ByRef Var2 As String, ByRef ObjectName As String) As String
+    Sub GetShownObject(ByRef ObjectFirst As String, ByRef ObjectSecond As String, ByRef ObjectName As String)
         If StartUp.MainForm.Panel_email.Visible = True Then
             ObjectName = Trim(Replace(StartUp.MainForm.emailaccount_Header.Text, "Email Account:", ""))
-            Var1 = 0
-            Var2 = 0
+            ObjectFirst = 0
+            ObjectSecond = 0
         End If
         If StartUp.MainForm.panel_network.Visible = True Then
             ObjectName = Trim(Replace(StartUp.MainForm.network_header.Text, "Network Account:", ""))
-            Var1 = 0
-            Var2 = 1
+            ObjectFirst = 0
+            ObjectSecond = 1
         End If
         If StartUp.MainForm.panel_web.Visible = True Then
             ObjectName = Trim(Replace(StartUp.MainForm.web_header.Text, "Web Account:", ""))
-            Var1 = 0
-            Var2 = 2
+            ObjectFirst = 0
+            ObjectSecond = 2
         End If
         If StartUp.MainForm.panel_windows.Visible = True Then
             ObjectName = Trim(Replace(StartUp.MainForm.windows_header.Text, "Windows Account:", ""))
-            Var1 = 0
-            Var2 = 3
+            ObjectFirst = 0
+            ObjectSecond = 3
         End If
         If StartUp.MainForm.panel_server.Visible = True Then
             ObjectName = Trim(Replace(StartUp.MainForm.server_header.Text, "Server Account:", ""))
-            Var1 = 1
-            Var2 = 0
+            ObjectFirst = 1
+            ObjectSecond = 0
         End If
         If StartUp.MainForm.Panel_workstation.Visible = True Then
             ObjectName = Trim(Replace(StartUp.MainForm.workstation_header.Text, "Workstation Account:", ""))
-            Var1 = 1
-            Var2 = 1
+            ObjectFirst = 1
+            ObjectSecond = 1
         End If
         If StartUp.MainForm.Panel_remote.Visible = True Then
             ObjectName = Trim(Replace(StartUp.MainForm.remote_header.Text, "Remote Account:", ""))
-            Var1 = 1
-            Var2 = 2
+            ObjectFirst = 1
+            ObjectSecond = 2
         End If
         If StartUp.MainForm.Panel_sql.Visible = True Then
             ObjectName = Trim(Replace(StartUp.MainForm.sql_header.Text, "SQL Account:", ""))
-            Var1 = 2
-            Var2 = 0
+            ObjectFirst = 2
+            ObjectSecond = 0
         End If
         If StartUp.MainForm.Panel_access.Visible = True Then
             ObjectName = Trim(Replace(StartUp.MainForm.access_header.Text, "Access Account:", ""))
-            Var1 = 2
-            Var2 = 1
+            ObjectFirst = 2
+            ObjectSecond = 1
         End If
-    End Function
+    End Sub
     Function GetXMLDataToTransfer(ByVal First As Integer, ByVal Second As Integer, ByVal ObjectName As String) As String
         Dim xmlc As XmlDocument
         Dim FileLoc As String = Application.StartupPath + "\Secure.enc"
