@@ -17,7 +17,7 @@ Partial Public Class Form1
 
                 Dim rxbuffer() As Byte
 
-                Dim myReceiver As New System.Net.Sockets.TcpClient
+                Dim myReceiver As System.Net.Sockets.TcpClient
 
                 Dim myPortIn As Integer
                 myPortIn = StartUp.OptionsForm.PortIn.Text
@@ -57,7 +57,7 @@ Partial Public Class Form1
                         destObject = CInt(doc.ChildNodes.Item(0).ChildNodes.Item(2).InnerXml)
                         destType = CInt(doc.ChildNodes.Item(0).ChildNodes.Item(3).InnerXml)
 
-                        Select Case CStr(destObject) & CStr(destType)
+                        Select Case destObject & destType
                             Case "00" : b = b & "Object Group: Password Object" & vbCrLf & "Object Type: Email Account" & vbCrLf
                             Case "01" : b = b & "Object Group: Password Object" & vbCrLf & "Object Type: Network Account" & vbCrLf
                             Case "02" : b = b & "Object Group: Password Object" & vbCrLf & "Object Type: Web Account" & vbCrLf
@@ -157,7 +157,6 @@ Partial Public Class Form1
             End If
 
         Catch ex As Exception
-            ex.ToString()
             MsgBox("Error Sending Message")
         Finally
             myTranmitter.Close()

@@ -334,9 +334,6 @@ Partial Public Class Form1
             xmlItem = Header
 
             xmlCount = 0
-            xmlTotal = 0
-
-            xmlCount = 0
             xmlTotal = xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(ChildNode1).ChildNodes(ChildNode2).ChildNodes.Count
 
             Do While xmlCount < xmlTotal
@@ -381,9 +378,6 @@ Partial Public Class Form1
         Dim xmlTotal As Integer
 
         xmlCount = 0
-        xmlTotal = 0
-
-        xmlCount = 0
         xmlTotal = xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(0).ChildNodes.Count
 
         Do While xmlCount < xmlTotal
@@ -426,9 +420,6 @@ Partial Public Class Form1
         Dim xmlTotal As Integer
 
         xmlCount = 0
-        xmlTotal = 0
-
-        xmlCount = 0
         xmlTotal = xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(1).ChildNodes.Count
 
         Do While xmlCount < xmlTotal
@@ -468,9 +459,6 @@ Partial Public Class Form1
 
         Dim xmlCount As Integer
         Dim xmlTotal As Integer
-
-        xmlCount = 0
-        xmlTotal = 0
 
         xmlCount = 0
         xmlTotal = xmlDoc.ChildNodes.Item(1).ChildNodes(1).ChildNodes(0).ChildNodes(2).ChildNodes.Count

@@ -35,7 +35,7 @@ Partial Public Class Form1
 
             If Not IsNothing(ExplorerTree.SelectedNode.Parent) Then
                 Select Case ExplorerTree.SelectedNode.Parent.ImageIndex
-                    Case "2" 'Email Account
+                    Case 2 'Email Account
                         Panel_email.Visible = True
                         panel_network.Visible = False
                         panel_web.Visible = False
@@ -57,7 +57,6 @@ Partial Public Class Form1
                         Dim nCount As Integer = 0
                         'get all nodes under EmailAccounts
                         Dim sectionNode As XmlNode = xmlEntry.ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes(0)
-                        nI = 0
                         nCount = sectionNode.ChildNodes.Count
                         While nI < nCount
                             If sectionNode.ChildNodes.Item(nI).Attributes.Item(0).Value = sSectionName Then
@@ -75,7 +74,7 @@ Partial Public Class Form1
                             End If
                             nI = nI + 1
                         End While
-                    Case "4" 'Network Account
+                    Case 4 'Network Account
                         panel_network.Visible = True
                         Panel_email.Visible = False
                         panel_web.Visible = False
@@ -96,7 +95,6 @@ Partial Public Class Form1
                         Dim nI As Integer = 0
                         Dim nCount As Integer = 0
                         Dim sectionNode As XmlNode = xmlEntry.ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes(1)
-                        nI = 0
                         nCount = sectionNode.ChildNodes.Count
                         While nI < nCount
                             If sectionNode.ChildNodes.Item(nI).Attributes.Item(0).Value = sSectionName Then
@@ -112,7 +110,7 @@ Partial Public Class Form1
                             End If
                             nI = nI + 1
                         End While
-                    Case "5" 'Web Account
+                    Case 5 'Web Account
                         panel_network.Visible = False
                         Panel_email.Visible = False
                         panel_windows.Visible = False
@@ -133,7 +131,6 @@ Partial Public Class Form1
                         Dim nI As Integer = 0
                         Dim nCount As Integer = 0
                         Dim sectionNode As XmlNode = xmlEntry.ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes(2)
-                        nI = 0
                         nCount = sectionNode.ChildNodes.Count
                         While nI < nCount
                             If sectionNode.ChildNodes.Item(nI).Attributes.Item(0).Value = sSectionName Then
@@ -148,7 +145,7 @@ Partial Public Class Form1
                             End If
                             nI = nI + 1
                         End While
-                    Case "6" 'Windows Account
+                    Case 6 'Windows Account
                         panel_network.Visible = False
                         Panel_email.Visible = False
                         panel_web.Visible = False
@@ -169,7 +166,6 @@ Partial Public Class Form1
                         Dim nI As Integer = 0
                         Dim nCount As Integer = 0
                         Dim sectionNode As XmlNode = xmlEntry.ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes(3)
-                        nI = 0
                         nCount = sectionNode.ChildNodes.Count
                         While nI < nCount
                             If sectionNode.ChildNodes.Item(nI).Attributes.Item(0).Value = sSectionName Then
@@ -187,7 +183,7 @@ Partial Public Class Form1
                             End If
                             nI = nI + 1
                         End While
-                    Case "7" 'Windows Server Account
+                    Case 7 'Windows Server Account
                         panel_network.Visible = False
                         Panel_email.Visible = False
                         panel_web.Visible = False
@@ -208,7 +204,6 @@ Partial Public Class Form1
                         Dim nI As Integer = 0
                         Dim nCount As Integer = 0
                         Dim sectionNode As XmlNode = xmlEntry.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(0)
-                        nI = 0
                         nCount = sectionNode.ChildNodes.Count
                         While nI < nCount
                             If sectionNode.ChildNodes.Item(nI).Attributes.Item(0).Value = sSectionName Then
@@ -226,7 +221,7 @@ Partial Public Class Form1
                             End If
                             nI = nI + 1
                         End While
-                    Case "8" 'Windows Workstation Account
+                    Case 8 'Windows Workstation Account
                         panel_network.Visible = False
                         Panel_email.Visible = False
                         panel_web.Visible = False
@@ -246,7 +241,6 @@ Partial Public Class Form1
                         Dim nI As Integer = 0
                         Dim nCount As Integer = 0
                         Dim sectionNode As XmlNode = xmlEntry.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(1)
-                        nI = 0
                         nCount = sectionNode.ChildNodes.Count
                         While nI < nCount
                             If sectionNode.ChildNodes.Item(nI).Attributes.Item(0).Value = sSectionName Then
@@ -264,7 +258,7 @@ Partial Public Class Form1
                             End If
                             nI = nI + 1
                         End While
-                    Case "9" 'Remote Account
+                    Case 9 'Remote Account
                         panel_network.Visible = False
                         Panel_email.Visible = False
                         panel_web.Visible = False
@@ -284,7 +278,6 @@ Partial Public Class Form1
                         Dim nI As Integer = 0
                         Dim nCount As Integer = 0
                         Dim sectionNode As XmlNode = xmlEntry.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(2)
-                        nI = 0
                         nCount = sectionNode.ChildNodes.Count
                         While nI < nCount
                             If sectionNode.ChildNodes.Item(nI).Attributes.Item(0).Value = sSectionName Then
@@ -302,7 +295,7 @@ Partial Public Class Form1
                             End If
                             nI = nI + 1
                         End While
-                    Case "10" 'Sql Server Account
+                    Case 10 'Sql Server Account
                         panel_network.Visible = False
                         Panel_email.Visible = False
                         panel_web.Visible = False
@@ -322,7 +315,6 @@ Partial Public Class Form1
                         Dim nI As Integer = 0
                         Dim nCount As Integer = 0
                         Dim sectionNode As XmlNode = xmlEntry.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(0)
-                        nI = 0
                         nCount = sectionNode.ChildNodes.Count
                         While nI < nCount
                             If sectionNode.ChildNodes.Item(nI).Attributes.Item(0).Value = sSectionName Then
@@ -340,7 +332,7 @@ Partial Public Class Form1
                             End If
                             nI = nI + 1
                         End While
-                    Case "11"
+                    Case 11
                         panel_network.Visible = False
                         Panel_email.Visible = False
                         panel_web.Visible = False
@@ -360,7 +352,6 @@ Partial Public Class Form1
                         Dim nI As Integer = 0
                         Dim nCount As Integer = 0
                         Dim sectionNode As XmlNode = xmlEntry.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(1)
-                        nI = 0
                         nCount = sectionNode.ChildNodes.Count
                         While nI < nCount
                             If sectionNode.ChildNodes.Item(nI).Attributes.Item(0).Value = sSectionName Then

@@ -18,8 +18,6 @@ Partial Public Class Form1
         Dim j As Integer
         Dim child1count As Integer
         j = 0
-        child1count = 0
-        j = 0
         child1count = xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes(3).ChildNodes.Count
         Do While j < child1count
             If xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes(3).ChildNodes.Item(j).Attributes.Item(0).Value = winlabel Then
@@ -57,8 +55,6 @@ Partial Public Class Form1
 
         Dim j As Integer
         Dim child1count As Integer
-        j = 0
-        child1count = 0
         j = 0
         child1count = xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(0).ChildNodes.Count
         Do While j < child1count
@@ -98,8 +94,6 @@ Partial Public Class Form1
         Dim j As Integer
         Dim child1count As Integer
         j = 0
-        child1count = 0
-        j = 0
         child1count = xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes.Count
         Do While j < child1count
             If xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes.Item(j).Attributes.Item(0).Value = workstationlabel Then
@@ -137,8 +131,6 @@ Partial Public Class Form1
 
         Dim j As Integer
         Dim child1count As Integer
-        j = 0
-        child1count = 0
         j = 0
         child1count = xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes.Count
         Do While j < child1count
@@ -178,8 +170,6 @@ Partial Public Class Form1
         Dim j As Integer
         Dim child1count As Integer
         j = 0
-        child1count = 0
-        j = 0
         child1count = xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(0).ChildNodes.Count
         Do While j < child1count
             If xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(0).ChildNodes.Item(j).Attributes.Item(0).Value = sqllabel Then
@@ -217,8 +207,6 @@ Partial Public Class Form1
 
         Dim j As Integer
         Dim child1count As Integer
-        j = 0
-        child1count = 0
         j = 0
         child1count = xmlSec.ChildNodes(1).ChildNodes(1).ChildNodes(2).ChildNodes(1).ChildNodes.Count
         Do While j < child1count

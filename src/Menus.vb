@@ -53,7 +53,6 @@ Module Menus
     Public Sub mnuAddNew_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuAddNew.Click
 
         Dim Stringer As String = ""
-        Dim StringerSearch As String = ""
         Dim pos As Integer
         Stringer = StartUp.MainForm.ExplorerTree.SelectedNode.Text
         pos = InStr(Stringer, "(")
@@ -162,9 +161,6 @@ Module Menus
         mXmlDoc = New XmlDocument()
         mXmlDoc.LoadXml(Decrypt(sr.ReadToEnd, ""))
         sr.Close()
-
-        mArray = 0
-        NodeCount = 0
 
         mArray = 0
 

@@ -114,8 +114,6 @@ Public Class Transfer
         objStreamReader.Close()
         Dim i, aMax As Integer
         i = 0
-        aMax = 0
-        i = 0
         aMax = xmlc.ChildNodes(1).ChildNodes(1).ChildNodes(First).ChildNodes(Second).ChildNodes.Count
         Do While i < aMax
             Dim s3 As String
