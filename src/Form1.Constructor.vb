@@ -13,7 +13,7 @@ Imports System.Threading
 Imports System.Net.Sockets
 Imports System.text
 Imports System.Security.Cryptography
-Imports MenuImageLib
+Imports Chris.Beckett.MenuImageLib
 
 
 Partial Public Class Form1

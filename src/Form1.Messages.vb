@@ -1,6 +1,6 @@
 Option Strict Off
 Option Explicit On
-Imports MenuImageLib
+Imports Chris.Beckett.MenuImageLib
 Imports System.Net.Sockets
 
 Partial Public Class Form1

@@ -5,7 +5,7 @@ Imports Microsoft.Win32
 Imports System.Windows.Forms
 Imports System.IO
 Imports System.Xml
-Imports MenuImageLib
+Imports Chris.Beckett.MenuImageLib
 
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form

@@ -116,9 +116,9 @@ Public Class Transfer
         i = 0
         aMax = xmlc.ChildNodes(1).ChildNodes(1).ChildNodes(First).ChildNodes(Second).ChildNodes.Count
         Do While i < aMax
-            Dim s3 As String
-            s3 = xmlc.ChildNodes(1).ChildNodes(1).ChildNodes(First).ChildNodes(Second).ChildNodes(i).Attributes(0).Value
-            If s3 = ObjectName Then
+            Dim itemName As String
+            itemName = xmlc.ChildNodes(1).ChildNodes(1).ChildNodes(First).ChildNodes(Second).ChildNodes(i).Attributes(0).Value
+            If itemName = ObjectName Then
                 Dim objects As String
 
                 objects = xmlc.ChildNodes(1).ChildNodes(1).ChildNodes(First).ChildNodes(Second).ChildNodes(i).OuterXml
